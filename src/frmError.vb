@@ -1,0 +1,6 @@
+''' <summary>
+''' Troubleshooting list only; all labels and layout come from InitializeComponent.
+''' </summary>
+Public Class frmError
+
+End Class
