@@ -11,7 +11,7 @@ Partial Public Class frmNORLETECCustom
         Me.Close()
     End Sub
 
-    Private Sub frmNORLETECCustom_Load(sender As Object, e As EventArgs)
+    Private Sub frmNORLETECCustom_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Double buffering lets these tables redraw smoothly; in this routine only the seven grids
         ' listed here get it.
         Call EnableDoubleBuffered(gridRead1, True)
@@ -24,6 +24,7 @@ Partial Public Class frmNORLETECCustom
         Call EnableDoubleBuffered(gridReadRanges, True)
         ' The communication settings are refreshed first, and only then does SetupGrids prepare
         ' the tables.
+        ReDim RegisterVals(500)
         UpdateCommunicationSettings()
         SetupGrids()
     End Sub

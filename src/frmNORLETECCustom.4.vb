@@ -10,7 +10,7 @@ Partial Public Class frmNORLETECCustom
         End If
     End Sub
 
-    Private Sub frmDataDiagnostics_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub frmDataDiagnostics_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' Returns to the selection form on close unless DontShowManFrm is set.
         If Not DontShowManFrm Then frmSelectProduct.Show()
     End Sub

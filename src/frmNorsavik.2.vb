@@ -7,7 +7,7 @@ Partial Public Class frmNorsavik
     ''' drawn off-screen and then shown at once, which cuts flicker when many cells repaint
     ''' together.
     ''' </summary>
-    Private Sub frmNorsavik_Load(sender As Object, e As EventArgs)
+    Private Sub frmNorsavik_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Enable Double Buffering
         EnableDoubleBuffered(gridRead1, True)
         EnableDoubleBuffered(gridReadLS, True)
@@ -17,6 +17,7 @@ Partial Public Class frmNorsavik
         EnableDoubleBuffered(gridHECERead, True)
         EnableDoubleBuffered(gridReadRanges, True)
 
+        ReDim RegisterVals(500)
         UpdateCommunicationSettings()
         SetupGrids()
     End Sub

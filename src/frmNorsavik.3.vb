@@ -567,9 +567,9 @@ Partial Public Class frmNorsavik
     End Sub
 
     ''' <summary>
-    ''' With no Handles clause, this runs only if attached by AddHandler.
+    ''' Runs when this window closes.
     ''' </summary>
-    Private Sub frmDataDiagnostics_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub frmDataDiagnostics_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
 
         ' Drops the Modbus link before the product selector is shown again.
         ModbusDisconnect()

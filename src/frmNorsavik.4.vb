@@ -671,9 +671,8 @@ Partial Public Class frmNorsavik
         If ModbusConnect() Then
             l = 60
             k = 0
-            ' The fills assume RegisterVals already has at least 60 elements; its declaration
-            ' gives it no bounds. Each block overwrites only its first l elements, and only those
-            ' l are sent.
+            ' RegisterVals is allocated in Load. Each block overwrites only its first l elements,
+            ' and only those l are sent.
             For i = 0 To (l / 2) - 1
                 RegisterTemp = ModbusFloatToRegisters(StringToNum(gridWrite.Item(2, i).Value))
                 ' Each float's two halves are stored swapped: element 1 of the converted pair goes

@@ -4,7 +4,7 @@ Partial Public Class frmWelraVelNORLETECStd
     ''' <summary>
     ''' SetupGrids must run before any read, because ReadModbus writes into the rows it adds.
     ''' </summary>
-    Private Sub frmMain_Load(sender As Object, e As EventArgs)
+    Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'https://stackoverflow.com/questions/14552335/datagridview-repaints-without-invalidating
         EnableDoubleBuffered(gridRead1, True)
         EnableDoubleBuffered(gridReadLS, True)
@@ -14,6 +14,7 @@ Partial Public Class frmWelraVelNORLETECStd
         EnableDoubleBuffered(gridHECERead, True)
         EnableDoubleBuffered(gridReadRanges, True)
 
+        ReDim RegisterVals(500)
         SetupGrids()
     End Sub
     ''' <summary>
@@ -671,7 +672,7 @@ Partial Public Class frmWelraVelNORLETECStd
             Threading.Thread.Sleep(10)
             ModbusReadHoldingRegisters(1, RegAdd, RegCount, RegVals)
             For Idx = 1 To RegCount Step 2
-                IsBusy = CDbl(ModbusRegistersToFloat(RegVals(Idx), RegVals(Idx - 1)))
+                IsBusy = CDbl(ModbusRegistersToFloat(RegVals(Idx - 1), RegVals(Idx)))
             Next
             Retry += 1
         End While

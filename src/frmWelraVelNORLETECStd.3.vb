@@ -121,7 +121,7 @@ Partial Public Class frmWelraVelNORLETECStd
         End If
     End Sub
 
-    Private Sub frmDataDiagnostics_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub frmDataDiagnostics_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Returns to product selection unless DontShowManFrm is set.
         If DontShowManFrm = False Then
             frmSelectProduct.Show()
