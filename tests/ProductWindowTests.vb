@@ -1,0 +1,101 @@
+Imports System.Reflection
+
+' What the three product windows share, each through its own handlers.
+Public Class ProductWindowTests
+
+    Private Shared Function Part(window As Form, name As String) As Object
+        Return window.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(window)
+    End Function
+
+    Private Shared Function Open(windowType As Type) As Form
+        Dim Window As Form = Activator.CreateInstance(windowType)
+        Window.Show()
+        Return Window
+    End Function
+
+    <Theory>
+    <InlineData("cmdNORLETECCustom", GetType(frmNORLETECCustom))>
+    <InlineData("cmdNorsavik", GetType(frmNorsavik))>
+    <InlineData("cmdWelraVel", GetType(frmWelraVelNORLETECStd))>
+    Public Sub ClosingTheChosenWindowBringsTheSelectorBack(button As String, windowType As Type)
+        Ui.Run(Sub()
+                   UseTempSettingsFile()
+                   Dim Selector As frmSelectProduct = Global.eRCM_Express_Diagnostic.My.MyProject.Forms.frmSelectProduct
+                   Selector.Show()
+                   Part(Selector, button).PerformClick()
+                   Dim Window As Form = Application.OpenForms.Cast(Of Form).Single(Function(f) f.GetType() Is windowType)
+                   Assert.False(Selector.Visible)
+
+                   Window.Close()
+                   Assert.True(Selector.Visible)
+               End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData(GetType(frmNORLETECCustom))>
+    <InlineData(GetType(frmNorsavik))>
+    <InlineData(GetType(frmWelraVelNORLETECStd))>
+    Public Sub HideRegisterColumnsHidesAndShowsThem(windowType As Type)
+        Ui.Run(Sub()
+                   Dim Window = Open(windowType)
+                   Dim Grids = {"gridReadLS", "gridReadStages", "gridReadThrows", "gridHECERead"}.Select(Function(g) CType(Part(Window, g), DataGridView)).ToList()
+                   Dim Menu As ToolStripMenuItem = Part(Window, "mnuHideRegs")
+
+                   Menu.PerformClick()
+                   Assert.All(Grids, Sub(g) Assert.False(g.Columns(1).Visible OrElse g.Columns(3).Visible))
+                   Assert.True(Grids.All(Function(g) g.Columns(2).Visible))
+                   Assert.Equal("Show Register Columns", Menu.Text)
+
+                   Menu.PerformClick()
+                   Assert.All(Grids, Sub(g) Assert.True(g.Columns(1).Visible AndAlso g.Columns(3).Visible))
+                   Assert.Equal("Hide Register Columns", Menu.Text)
+               End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData(GetType(frmNORLETECCustom))>
+    <InlineData(GetType(frmNorsavik))>
+    <InlineData(GetType(frmWelraVelNORLETECStd))>
+    Public Sub ReadWithNoDeviceShowsTheReasonAndKeepsTheTables(windowType As Type)
+        Ui.Run(Sub()
+                   Using Unit As New Device
+                       Unit.Server.Stop()
+                       Dim Window = Open(windowType)
+                       Dim Table As DataGridView = Part(Window, "gridWrite")
+                       Table(2, 0).Value = "5"
+                       Dim Reason As String = Nothing
+
+                       Using Watch = Ui.Answer(Sub(f) Reason = CType(f, frmError).lblReadErr.Text)
+                           Part(Window, "cmdRead").PerformClick()
+                           Assert.Equal({"frmError"}, Watch.Dialogs)
+                       End Using
+                       Assert.Equal("Connection refused", Reason)
+                       Assert.Equal("5", Table(2, 0).Value)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData(GetType(frmNORLETECCustom))>
+    <InlineData(GetType(frmNorsavik))>
+    <InlineData(GetType(frmWelraVelNORLETECStd))>
+    Public Sub AboutOpensTheOneHelpWindowAndTheLicenceNotice(windowType As Type)
+        Ui.Run(Sub()
+                   Dim Window = Open(windowType)
+                   Part(Window, "mnuHelp").PerformClick()
+                   Part(Window, "mnuHelp").PerformClick()
+                   Dim Help = Application.OpenForms.OfType(Of frmDataDiagnosticsHelp).Single()
+                   Assert.True(Help.Visible)
+                   Assert.Same(Window, Help.Owner)
+
+                   Dim Shown As New List(Of Object)
+                   Using Watch = Ui.Answer(Sub(f)
+                                               Dim Legal = CType(f, frmLegal)
+                                               Shown.AddRange({Legal.TextBox1.Visible, Legal.cmdReject.Visible, Legal.cmdAccept.Visible, Legal.cmdAccept.Text})
+                                           End Sub)
+                       Part(Window, "mnuSoftwareLic").PerformClick()
+                   End Using
+                   Assert.Equal(New Object() {False, False, True, "Ok"}, Shown)
+               End Sub)
+    End Sub
+End Class
