@@ -154,7 +154,7 @@ Partial Public Class frmNorsavik
         k = 0
         For Col = 1 To 6
 
-            StartReg = 41045 + k * 2
+            StartReg = 41045 + (Col - 1) * gridReadStages.RowCount * 2
             EndReg = StartReg + 98
             ' m is the first register of the column's last float: RowCount floats, two registers
             ' each.
@@ -182,7 +182,7 @@ Partial Public Class frmNorsavik
         k = 0
         For Col = 1 To 10
 
-            StartReg = 41405 + k * 2
+            StartReg = 41405 + (Col - 1) * gridReadThrows.RowCount * 2
             EndReg = StartReg + 98
             m = StartReg + (gridReadThrows.RowCount * 2) - 2
 
@@ -204,11 +204,11 @@ Partial Public Class frmNorsavik
             Loop
         Next Col
 
-        'read HECE points
+        'read HECE points: head ends from 42005 and crank ends from 42805, alternating columns
         k = 0
         For Col = 1 To 20
 
-            StartReg = 42005 + k * 2
+            StartReg = If(Col Mod 2 = 1, 42005, 42805) + ((Col - 1) \ 2) * gridHECERead.RowCount * 2
             EndReg = StartReg + 98
             m = StartReg + (gridHECERead.RowCount * 2) - 2
 
@@ -328,7 +328,7 @@ Partial Public Class frmNorsavik
 
             k = 136
             j = 2
-            StartReg = 226
+            StartReg = 272
             modDataDiagnostics.ModbusReadHoldingRegisters(1, StartReg, j, RegisterVals)
             For i = 1 To j Step 2
                 gridWrite.Item(2, k).Value = ModbusRegistersToFloat(RegisterVals(i), RegisterVals(i - 1))

@@ -1,7 +1,7 @@
 Imports ModbusDevice
 
-' Starts the Modbus stand-in on a free loopback port and points the program's connection at
-' it, as the Settings dialog does.
+' Starts the Modbus stand-in on a free loopback port and starts the program with its settings
+' file pointing at it.
 Public Class Device
     Implements IDisposable
 
@@ -9,17 +9,7 @@ Public Class Device
 
     Public Sub New()
         Server.Start()
-        eRCMExpressConnection.ModbusTCPIPControl = New WSMBT.WSMBTControl
-        eRCMExpressConnection.ModbusSerialControl = New WSMBS.WSMBSControl
-        ComMode = CommunicationModes.Modbus_Over_TCIP
-        With eRCMExpressConnection.ModbusTCPIPSettings
-            .SlaveIPAddy = "127.0.0.1"
-            .SlaveIPPort = Server.Port
-            .Timeout = 1000
-            .Mode = WSMBT.Mode.Master
-        End With
-        WaitAfterWriteMilliseconds = 0
-        UpdateCommunicationSettings()
+        StartProgram({"0", "127.0.0.1", Server.Port.ToString(), "1000", "0"})
     End Sub
 
     ' A 32-bit value in two registers, high word first unless lowFirst.

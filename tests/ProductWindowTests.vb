@@ -3,14 +3,8 @@ Imports System.Reflection
 ' What the three product windows share, each through its own handlers.
 Public Class ProductWindowTests
 
-    Private Shared Function Part(window As Form, name As String) As Object
+    Public Shared Function Part(window As Form, name As String) As Object
         Return window.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(window)
-    End Function
-
-    Private Shared Function Open(windowType As Type) As Form
-        Dim Window As Form = Activator.CreateInstance(windowType)
-        Window.Show()
-        Return Window
     End Function
 
     <Theory>
@@ -19,9 +13,7 @@ Public Class ProductWindowTests
     <InlineData("cmdWelraVel", GetType(frmWelraVelNORLETECStd))>
     Public Sub ClosingTheChosenWindowBringsTheSelectorBack(button As String, windowType As Type)
         Ui.Run(Sub()
-                   UseTempSettingsFile()
-                   Dim Selector As frmSelectProduct = Global.eRCM_Express_Diagnostic.My.MyProject.Forms.frmSelectProduct
-                   Selector.Show()
+                   Dim Selector = StartProgram()
                    Part(Selector, button).PerformClick()
                    Dim Window As Form = Application.OpenForms.Cast(Of Form).Single(Function(f) f.GetType() Is windowType)
                    Assert.False(Selector.Visible)
@@ -37,7 +29,7 @@ Public Class ProductWindowTests
     <InlineData(GetType(frmWelraVelNORLETECStd))>
     Public Sub HideRegisterColumnsHidesAndShowsThem(windowType As Type)
         Ui.Run(Sub()
-                   Dim Window = Open(windowType)
+                   Dim Window = OpenWindow(windowType)
                    Dim Grids = {"gridReadLS", "gridReadStages", "gridReadThrows", "gridHECERead"}.Select(Function(g) CType(Part(Window, g), DataGridView)).ToList()
                    Dim Menu As ToolStripMenuItem = Part(Window, "mnuHideRegs")
 
@@ -60,7 +52,7 @@ Public Class ProductWindowTests
         Ui.Run(Sub()
                    Using Unit As New Device
                        Unit.Server.Stop()
-                       Dim Window = Open(windowType)
+                       Dim Window = OpenWindow(windowType)
                        Dim Table As DataGridView = Part(Window, "gridWrite")
                        Table(2, 0).Value = "5"
                        Dim Reason As String = Nothing
@@ -81,7 +73,7 @@ Public Class ProductWindowTests
     <InlineData(GetType(frmWelraVelNORLETECStd))>
     Public Sub AboutOpensTheOneHelpWindowAndTheLicenceNotice(windowType As Type)
         Ui.Run(Sub()
-                   Dim Window = Open(windowType)
+                   Dim Window = OpenWindow(windowType)
                    Part(Window, "mnuHelp").PerformClick()
                    Part(Window, "mnuHelp").PerformClick()
                    Dim Help = Application.OpenForms.OfType(Of frmDataDiagnosticsHelp).Single()

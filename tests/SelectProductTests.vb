@@ -3,9 +3,7 @@ Public Class SelectProductTests
     <Fact>
     Public Sub StartLoadsTheSettingsFileAndOpensTheChosenProduct()
         Ui.Run(Sub()
-                   File.WriteAllLines(UseTempSettingsFile(), {"0", "127.0.0.1", "1502", "700", "250"})
-                   Dim Selector As New frmSelectProduct
-                   Selector.Show()
+                   Dim Selector = StartProgram({"0", "127.0.0.1", "1502", "700", "250"})
 
                    Assert.Equal("127.0.0.1", eRCMExpressConnection.ModbusTCPIPSettings.SlaveIPAddy)
                    Assert.Equal(1502, eRCMExpressConnection.ModbusTCPIPSettings.SlaveIPPort)
@@ -21,9 +19,7 @@ Public Class SelectProductTests
     <Fact>
     Public Sub WithoutASettingsFileTheProductsFixedAddressIsUsed()
         Ui.Run(Sub()
-                   UseTempSettingsFile()
-                   Dim Selector As New frmSelectProduct
-                   Selector.Show()
+                   StartProgram()
 
                    Assert.Equal("X", eRCMExpressConnection.ModbusTCPIPSettings.SlaveIPAddy)
                    Assert.Equal(502, eRCMExpressConnection.ModbusTCPIPSettings.SlaveIPPort)

@@ -32,18 +32,24 @@ Public Module Ui
                      Catch ex As Exception
                          Failure = ex
                      Finally
-                         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                             f.Dispose()
+                         ' Closing a window can open another, as the program does. Mono does
+                         ' not close a disabled form.
+                         For Round As Integer = 1 To 5
+                             For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                 f.Enabled = True
+                                 f.Close()
+                                 f.Dispose()
+                             Next
                          Next
                          Done.Set()
                      End Try
                  End Sub)
-        If Not Done.Wait(180000) Then Throw New TimeoutException("UI step did not finish")
+        If Not Done.Wait(60000) Then Throw New TimeoutException("UI step did not finish")
         If Failure IsNot Nothing Then ExceptionDispatchInfo.Capture(Failure).Throw()
     End Sub
 
-    ' Each modal dialog that opens while the returned timer runs is given to answer, which
-    ' closes it. Message boxes are recorded in Messages by their text and closed.
+    ' Each modal dialog that opens while the returned watch runs is given to handler, then
+    ' closed. Message boxes are recorded in Messages by their text and answered Yes.
     Public Function Answer(Optional handler As Action(Of Form) = Nothing) As DialogWatch
         Return New DialogWatch(handler)
     End Function
@@ -60,7 +66,7 @@ Public Module Ui
         Public Sub New(handler As Action(Of Form))
             AnswerDialog = handler
             For Each f As Form In Application.OpenForms
-                Known.Add(f)
+                If f.Visible Then Known.Add(f)
             Next
             Poll.Start()
         End Sub
@@ -71,7 +77,7 @@ Public Module Ui
                 Known.Add(f)
                 If f.GetType().Name = "MessageBoxForm" Then
                     Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-                    f.Close()
+                    f.DialogResult = DialogResult.Yes
                 Else
                     Dialogs.Add(f.GetType().Name)
                     If AnswerDialog IsNot Nothing Then AnswerDialog(f)
