@@ -31,6 +31,7 @@ Public Class frmNORLETECCustomClientConfigurator
         End Try
 
         SkipSendingMsgWarning = True : cmdSend.PerformClick() : SkipSendingMsgWarning = False
+        If InitSendDataFailed Then Exit Sub
         Timer2.Enabled = True
         Dim NewThread As New System.Threading.Thread(AddressOf listenerThread)
         Dim TheThread As New Thread(AddressOf Me.listenerThread)
@@ -40,7 +41,8 @@ Public Class frmNORLETECCustomClientConfigurator
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         Timer2.Enabled = False
         MsgBox("Unable to receive a response from ERCM Express. Make sure you are correctly connected to LAN 1 (Config LAN).")
-        Me.Close()
+        ' A disabled form ignores Close under Mono, and cmdSend_Click disabled it.
+        Me.Enabled = True : Me.Close()
     End Sub
     Private Sub cmdViewerFileBrowse_Click(sender As Object, e As EventArgs) Handles cmdViewerFileBrowse1.Click, cmdViewerFileBrowse2.Click, cmdViewerFileBrowse3.Click, cmdViewerFileBrowse4.Click, cmdViewerFileBrowse5.Click, cmdViewerFileBrowse6.Click, cmdViewerFileBrowse7.Click, cmdViewerFileBrowse8.Click, cmdViewerFileBrowse9.Click
         Dim ThisButton As Button = sender
@@ -131,7 +133,7 @@ Public Class frmNORLETECCustomClientConfigurator
     End Sub
     Private Sub SendData()
         Try
-            Dim client As New TcpClient("192.168.2.201", 80), SendDataToExpress As NetworkStream = client.GetStream()
+            Dim client As New TcpClient(My.Settings.eRCMExpressConfigAddress, 80), SendDataToExpress As NetworkStream = client.GetStream()
             Dim SendData() As Byte, Header() As Byte, Count As Integer, Stream As System.IO.Stream, CurrTxtBox As TextBox
             Dim TotalViewerFiles As Integer, i As Integer
             'Count the viewer files to send
@@ -298,7 +300,7 @@ Public Class frmNORLETECCustomClientConfigurator
         Catch ex As Exception
             Timer2.Enabled = False
             MsgBox("An error occurred trying to send settings to eRCM Express. Make sure you are properly connected to eRCM Express LAN port 1 (192.168.2.201)")
-            If SkipSendingMsgWarning = True Then Me.Close() : InitSendDataFailed = True
+            If SkipSendingMsgWarning = True Then Me.Enabled = True : Me.Close() : InitSendDataFailed = True
             OkToShowCurrentInfo = True
         End Try
     End Sub
