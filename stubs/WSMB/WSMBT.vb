@@ -25,9 +25,6 @@ Namespace WSMBT
     End Enum
 
     Public Class WSMBTControl
-        Private Const MaxRead As Integer = 125
-        Private Const MaxWrite As Integer = 123
-
         Private ReadOnly gate As New Object
         Private client As TcpClient
         Private stream As NetworkStream
@@ -75,38 +72,20 @@ Namespace WSMBT
         End Sub
 
         Public Function ReadHoldingRegisters(unitId As Byte, address As UShort, quantity As UShort, registers() As Short) As Result
-            Return ReadRegisters(3, unitId, address, quantity, registers)
+            SyncLock gate
+                Return ModbusFrames.ReadRegisters(3, unitId, address, quantity, registers, AddressOf Transact, AddressOf Fail)
+            End SyncLock
         End Function
 
         Public Function ReadInputRegisters(unitId As Byte, address As UShort, quantity As UShort, registers() As Short) As Result
-            Return ReadRegisters(4, unitId, address, quantity, registers)
+            SyncLock gate
+                Return ModbusFrames.ReadRegisters(4, unitId, address, quantity, registers, AddressOf Transact, AddressOf Fail)
+            End SyncLock
         End Function
 
-        ' Sends registers(0 .. quantity-1) in frames of at most 123 registers.
         Public Function WriteMultipleRegisters(unitId As Byte, address As UShort, quantity As UShort, registers() As Short) As Result
             SyncLock gate
-                Dim check = CheckArgs(quantity, registers)
-                If check <> Result.Ok Then Return check
-                For offset As Integer = 0 To quantity - 1 Step MaxWrite
-                    Dim n = Math.Min(MaxWrite, quantity - offset)
-                    Dim start = address + offset
-                    If start > 65535 Then Return Fail(Result.IllegalDataAddress, "Illegal data address")
-                    Dim request(5 + 2 * n) As Byte
-                    request(0) = 16 : request(1) = Hi(start) : request(2) = Lo(start)
-                    request(3) = 0 : request(4) = CByte(n) : request(5) = CByte(2 * n)
-                    For i = 0 To n - 1
-                        Dim v = registers(offset + i) And &HFFFF
-                        request(6 + 2 * i) = Hi(v)
-                        request(7 + 2 * i) = Lo(v)
-                    Next
-                    Dim reply() As Byte = Nothing
-                    Dim r = Transact(unitId, request, reply)
-                    If r <> Result.Ok Then Return r
-                    If reply.Length <> 5 OrElse Word(reply, 1) <> start OrElse Word(reply, 3) <> n Then
-                        Return Fail(Result.ResponseError, "Response does not echo address and quantity")
-                    End If
-                Next
-                Return Result.Ok
+                Return ModbusFrames.WriteRegisters(unitId, address, quantity, registers, AddressOf Transact, AddressOf Fail)
             End SyncLock
         End Function
 
@@ -114,42 +93,16 @@ Namespace WSMBT
             Return lastError
         End Function
 
-        ' Two registers, high word first, hold one 32-bit value.
         Public Function RegistersToFloat(hiReg As Short, loReg As Short) As Single
-            Return BitConverter.ToSingle(BitConverter.GetBytes(RegistersToInt32(hiReg, loReg)), 0)
+            Return ModbusFrames.RegistersToFloat(hiReg, loReg)
         End Function
 
         Public Function RegistersToInt32(hiReg As Short, loReg As Short) As Integer
-            Return (CInt(hiReg) << 16) Or (CInt(loReg) And &HFFFF)
+            Return ModbusFrames.RegistersToInt32(hiReg, loReg)
         End Function
 
-        ' Returns {high word, low word}.
         Public Function FloatToRegisters(value As Single) As Short()
-            Dim bits = BitConverter.ToInt32(BitConverter.GetBytes(value), 0)
-            Return New Short() {CShort(bits >> 16), ToShort(bits And &HFFFF)}
-        End Function
-
-        ' Fills registers(0 .. quantity-1) in place, in frames of at most 125 registers.
-        Private Function ReadRegisters(functionCode As Byte, unitId As Byte, address As UShort, quantity As UShort, registers() As Short) As Result
-            SyncLock gate
-                Dim check = CheckArgs(quantity, registers)
-                If check <> Result.Ok Then Return check
-                For offset As Integer = 0 To quantity - 1 Step MaxRead
-                    Dim n = Math.Min(MaxRead, quantity - offset)
-                    Dim start = address + offset
-                    If start > 65535 Then Return Fail(Result.IllegalDataAddress, "Illegal data address")
-                    Dim reply() As Byte = Nothing
-                    Dim r = Transact(unitId, New Byte() {functionCode, Hi(start), Lo(start), 0, CByte(n)}, reply)
-                    If r <> Result.Ok Then Return r
-                    If reply.Length <> 2 + 2 * n OrElse reply(1) <> 2 * n Then
-                        Return Fail(Result.ResponseError, "Wrong byte count in response")
-                    End If
-                    For i = 0 To n - 1
-                        registers(offset + i) = ToShort(Word(reply, 2 + 2 * i))
-                    Next
-                Next
-                Return Result.Ok
-            End SyncLock
+            Return ModbusFrames.FloatToRegisters(value)
         End Function
 
         ' Sends one request PDU and returns the reply PDU (function code first).
@@ -175,7 +128,7 @@ Namespace WSMBT
                     ' A reply with another transaction id is a late answer to an earlier request.
                     If Word(header, 0) <> transactionId Then Continue Do
                     If header(6) <> unitId Then Return Fail(Result.ResponseError, "Unit id mismatch in response")
-                    If body(0) = (pdu(0) Or &H80) AndAlso body.Length >= 2 Then Return ExceptionResult(body(1))
+                    If body(0) = (pdu(0) Or &H80) AndAlso body.Length >= 2 Then Return ModbusFrames.ExceptionReply(body(1), AddressOf Fail)
                     If body(0) <> pdu(0) Then Return Fail(Result.ResponseError, "Function code mismatch in response")
                     reply = body
                     Return Result.Ok
@@ -212,46 +165,14 @@ Namespace WSMBT
             stream = Nothing
         End Sub
 
-        Private Function CheckArgs(quantity As UShort, registers() As Short) As Result
-            If quantity = 0 Then Return Fail(Result.IllegalDataValue, "Quantity must be at least 1")
-            If registers Is Nothing OrElse registers.Length < quantity Then Return Fail(Result.IllegalDataValue, "Register array is shorter than the quantity")
-            Return Result.Ok
-        End Function
-
-        Private Function ExceptionResult(code As Byte) As Result
-            Select Case code
-                Case 1 : Return Fail(Result.IllegalFunction, "Illegal function")
-                Case 2 : Return Fail(Result.IllegalDataAddress, "Illegal data address")
-                Case 3 : Return Fail(Result.IllegalDataValue, "Illegal data value")
-                Case 4 : Return Fail(Result.SlaveDeviceFailure, "Slave device failure")
-                Case Else : Return Fail(Result.ResponseError, "Modbus exception code " & code)
-            End Select
-        End Function
-
-        Private Function Fail(r As Result, reason As String) As Result
+        Private Function Fail(code As Integer, reason As String) As Result
             lastError = reason
-            Return r
+            Return CType(code, Result)
         End Function
 
         ' A timeout of 0 or less (an unset setting) means the default of one second.
         Private Shared Function Ms(timeout As Integer) As Integer
             Return If(timeout > 0, timeout, 1000)
-        End Function
-
-        Private Shared Function Hi(v As Integer) As Byte
-            Return CByte((v >> 8) And &HFF)
-        End Function
-
-        Private Shared Function Lo(v As Integer) As Byte
-            Return CByte(v And &HFF)
-        End Function
-
-        Private Shared Function Word(data() As Byte, index As Integer) As Integer
-            Return CInt(data(index)) * 256 + data(index + 1)
-        End Function
-
-        Private Shared Function ToShort(v As Integer) As Short
-            Return CShort(If(v > 32767, v - 65536, v))
         End Function
     End Class
 
