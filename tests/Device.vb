@@ -13,7 +13,7 @@ Public Class Device
     End Sub
 
     ' A 32-bit value in two registers, high word first unless lowFirst.
-    Public Sub PutBits(offset As Integer, bytes() As Byte, Optional lowFirst As Boolean = False)
+    Private Sub PutBits(offset As Integer, bytes() As Byte, Optional lowFirst As Boolean = False)
         Dim Hi = BitConverter.ToInt16(bytes, 2), Lo = BitConverter.ToInt16(bytes, 0)
         Server.Registers(offset) = If(lowFirst, Lo, Hi)
         Server.Registers(offset + 1) = If(lowFirst, Hi, Lo)

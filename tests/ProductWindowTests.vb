@@ -3,7 +3,7 @@ Imports System.Reflection
 ' What the three product windows share, each through its own handlers.
 Public Class ProductWindowTests
 
-    Public Shared Function Part(window As Form, name As String) As Object
+    Private Shared Function Part(window As Form, name As String) As Object
         Return window.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(window)
     End Function
 
