@@ -618,6 +618,7 @@ Partial Public Class frmNORLETECCustom
         Dim DataDiagnosticsSettings As New frmDataDiagnosticsSettings
         ' ShowDialog(Me) blocks until the dialog closes, with this form as its owner.
         DataDiagnosticsSettings.ShowDialog(Me)
+        DataDiagnosticsSettings.Dispose()
 
         ' Runs after the modal dialog closes, whether it was confirmed or cancelled, because the
         ' result of ShowDialog is not checked.

@@ -335,7 +335,7 @@ Partial Public Class frmNORLETECCustom
                         End If
                         rowIndex += 1
                     Next
-                    fromAddress += scols / 2
+                    fromAddress += scols
                     rowIndex = 0
                 Next
             Next
@@ -369,7 +369,7 @@ Partial Public Class frmNORLETECCustom
 
                             rowIndex += 1
                         Next
-                        fromAddress += scols / 2
+                        fromAddress += scols
                         rowIndex = 50
                     Next
                 Next
@@ -405,7 +405,9 @@ Partial Public Class frmNORLETECCustom
                 rowIndex = 0
                 fromAddress = 1284
                 For j = 10 To gridReadStages.ColumnCount - 1 Step 2
-                    If gridReadStages.Columns(j).HeaderText.Substring(4, 1) - (gridReadStages.Columns(j).HeaderText.Substring(4, 1) - 1) > Serv2NumStages Then Exit For
+                    ' Column 10 holds the second service's stage 1, so its stage number is the
+                    ' header's less that of column 10, plus 1.
+                    If gridReadStages.Columns(j).HeaderText.Substring(4, 1) - (gridReadStages.Columns(10).HeaderText.Substring(4, 1) - 1) > Serv2NumStages Then Exit For
                     ModbusReadHoldingRegisters(1, fromAddress, scols, RegisterVals)
                     regIndex = 1
                     For i = 1 To scols Step 2

@@ -95,10 +95,10 @@ Public Class frmNORLETECCustomClientConfigurator
         End If
     End Function
     Public Sub listenerThread()
+        Dim server As TcpListener, client As TcpClient = Nothing
         Try
-            Dim server As TcpListener
             server = New TcpListener(IPAddress.Any, 80)
-            Dim client As TcpClient, stream As NetworkStream
+            Dim stream As NetworkStream
             Dim bufferSize As Integer = 1024, bytesRead As Integer
             Dim buffer(bufferSize) As Byte
 
@@ -127,6 +127,8 @@ Public Class frmNORLETECCustomClientConfigurator
             Loop Until CloseUp = True
             server.Stop()
         Catch ex As Exception
+            If client IsNot Nothing Then client.Close()
+            If server IsNot Nothing Then server.Stop()
             MsgBox("listenerThread exception caught: " & ex.Message)
             Exit Sub
         End Try
@@ -247,8 +249,8 @@ Public Class frmNORLETECCustomClientConfigurator
             Header.CopyTo(SendData, Count)
             Count = SendData.Length
             If File.Exists(txtFirmware.Text) Then
-                Dim EncryptedKey As String
-                EncryptedKey = txtFirmware.Text.Substring(txtFirmware.Text.IndexOf("_") + 1, txtFirmware.Text.IndexOf(".") - txtFirmware.Text.IndexOf("_") - 1)
+                Dim EncryptedKey As String, FirmwareName As String = Path.GetFileName(txtFirmware.Text)
+                EncryptedKey = FirmwareName.Substring(FirmwareName.IndexOf("_") + 1, FirmwareName.IndexOf(".") - FirmwareName.IndexOf("_") - 1)
                 If VerifiedSelfExtrator(EncryptedKey, txtFirmware.Text) Then
                     'Send firmware file
                     Stream = File.OpenRead(txtFirmware.Text)
@@ -269,6 +271,7 @@ Public Class frmNORLETECCustomClientConfigurator
                     ReDim Preserve SendData(SendData.Length + Header.Length - 1)
                     Header.CopyTo(SendData, Count)
                     Count = SendData.Length
+                    Stream.Close()
                 Else
                     Header = System.BitConverter.GetBytes(CLng(0)) : ReDim Preserve SendData(SendData.Length + Header.Length - 1) : Header.CopyTo(SendData, Count) : Count = SendData.Length
                     MsgBox("Invalid firmware file.")
@@ -473,11 +476,11 @@ Public Class frmNORLETECCustomClientConfigurator
         Dim thisText As TextBox = CType(sender, TextBox)
         Dim ktp As Char = e.KeyChar
         Select Case ktp
-            Case Threading.Thread.CurrentThread.CurrentCulture.NumberFormat.NumberDecimalSeparator
+            Case "."
                 Dim count As Integer = 0
                 Dim i As Integer
                 For i = 0 To thisText.Text.Length - 1
-                    If (thisText.Text(i) = Threading.Thread.CurrentThread.CurrentCulture.NumberFormat.NumberDecimalSeparator) Then
+                    If (thisText.Text(i) = ".") Then
                         count += +1
                     End If
                 Next

@@ -21,7 +21,7 @@ Public Class ConfiguratorTests
     End Function
 
     Private Shared Function TempFolder() As String
-        Dim Folder = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Dim Folder = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & "_v1.2")
         Directory.CreateDirectory(Folder)
         Return Folder
     End Function
@@ -63,6 +63,16 @@ Public Class ConfiguratorTests
                        C.txtViewerFile1.Text = Path.Combine(Folder, "a.rvf")
                        C.txtViewerFile2.Text = Path.Combine(Folder, "b.rvf")
                        C.optActiveViewerFile2Serv1.Checked = True
+                       ' Addresses take dots and no commas, whatever the culture's decimal separator.
+                       Dim Culture = Threading.Thread.CurrentThread.CurrentCulture
+                       Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                       Dim Dot As New KeyPressEventArgs("."c), Comma As New KeyPressEventArgs(","c)
+                       For Each Key In {Dot, Comma}
+                           GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(C.txtIPAddress, {Key})
+                       Next
+                       Threading.Thread.CurrentThread.CurrentCulture = Culture
+                       Assert.False(Dot.Handled)
+                       Assert.True(Comma.Handled)
                        C.txtIPAddress.Text = "10.1.2.3"
                        C.txtSubnetMask.Text = "255.255.0.0"
                        C.txtGateway.Text = "10.1.0.1"

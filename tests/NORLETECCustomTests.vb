@@ -23,6 +23,7 @@ Public Class NORLETECCustomTests
                        Unit.PutFloat(3654, 100)            ' Ranges2, row 0
                        Unit.PutInt32(544, 11)              ' Serv2 LS: error of step 1, row 50
                        Unit.PutFloat(1284, 66)             ' Serv2 stage, row 0
+                       Unit.PutFloat(1344, 77)             ' Serv2 stage 2 (past its count), row 0
 
                        Dim W As New frmNORLETECCustom
                        W.Show()
@@ -51,6 +52,7 @@ Public Class NORLETECCustomTests
                        W.cmdRead.PerformClick()
                        Assert.Equal(11.0F, W.gridReadLS(2, 50).Value)
                        Assert.Equal(66.0F, W.gridReadStages(10, 0).Value)
+                       Assert.Equal("", W.gridReadStages(12, 0).Value)
                    End Using
                End Sub)
     End Sub
