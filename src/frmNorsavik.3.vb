@@ -548,6 +548,7 @@ Partial Public Class frmNorsavik
         Dim frmTmp As frmDataDiagnosticsSettings
         frmTmp = New frmDataDiagnosticsSettings
         frmTmp.ShowDialog(Me)
+        frmTmp.Dispose()
         ' Runs after the dialog closes, whatever its result, so a cancelled dialog still leads to
         ' the settings being reapplied.
         modDataDiagnostics.UpdateCommunicationSettings()

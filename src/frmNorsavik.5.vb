@@ -23,5 +23,6 @@ Partial Public Class frmNorsavik
         TestForm.frmRef = Me
         ' Modal, so this handler does not return until the timing-test dialog closes.
         TestForm.ShowDialog(Me)
+        TestForm.Dispose()
     End Sub
 End Class

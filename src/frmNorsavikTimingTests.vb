@@ -198,26 +198,26 @@ Public Class frmNorsavikTimingTests
             RResp(4) = WVals(1)
             RResp(5) = WVals(0)
             WVals = ModbusFloatToRegisters(CurrRPM)
-            RResp(4) = WVals(1)
-            RResp(5) = WVals(0)
-            WVals = ModbusFloatToRegisters(CurrTs(1))
             RResp(6) = WVals(1)
             RResp(7) = WVals(0)
-            WVals = ModbusFloatToRegisters(CurrTs(2))
+            WVals = ModbusFloatToRegisters(CurrTs(1))
             RResp(8) = WVals(1)
             RResp(9) = WVals(0)
-            WVals = ModbusFloatToRegisters(CurrTs(3))
+            WVals = ModbusFloatToRegisters(CurrTs(2))
             RResp(10) = WVals(1)
             RResp(11) = WVals(0)
-            WVals = ModbusFloatToRegisters(CurrTs(4))
+            WVals = ModbusFloatToRegisters(CurrTs(3))
             RResp(12) = WVals(1)
             RResp(13) = WVals(0)
-            WVals = ModbusFloatToRegisters(CurrTs(5))
+            WVals = ModbusFloatToRegisters(CurrTs(4))
             RResp(14) = WVals(1)
             RResp(15) = WVals(0)
-            WVals = ModbusFloatToRegisters(CurrTs(6))
+            WVals = ModbusFloatToRegisters(CurrTs(5))
             RResp(16) = WVals(1)
             RResp(17) = WVals(0)
+            WVals = ModbusFloatToRegisters(CurrTs(6))
+            RResp(18) = WVals(1)
+            RResp(19) = WVals(0)
             ModbusWriteMultipleRegisters(1, wAddr, RCnt, RResp)
             'Write Calculate [=1]
             ' (Calculate register# 40273 at location 272)
@@ -268,6 +268,7 @@ Public Class frmNorsavikTimingTests
             Application.DoEvents()
 
         Next cntr
+        ModbusDisconnect()
     End Sub
 
     Private Sub GenOptPoint()
@@ -276,10 +277,10 @@ Public Class frmNorsavikTimingTests
         Dim cntr2 As Integer
 
         ValRange = PsMax - PsMin
-        ValTemp = ValRange / 2
+        ValTemp = PsMin + ValRange / 2
         ' Random.Next takes Integer bounds and excludes the upper one, so the Single limits are
         ' rounded. For example, a range of 100 gives Next(-31, 31), an offset from -31 to 30 added
-        ' to half the range width (50), then clamped to the minimum and maximum.
+        ' to the middle of the range, then clamped to the minimum and maximum.
         ValTemp += RanGen.Next(-ValRange * 0.31, ValRange * 0.31)
         If ValTemp < PsMin Then ValTemp = PsMin
         If ValTemp > PsMax Then ValTemp = PsMax
@@ -296,7 +297,7 @@ Public Class frmNorsavikTimingTests
         End If
         CurrPs = ValTemp
         ValRange = PdMax - PdMin
-        ValTemp = ValRange / 2
+        ValTemp = PdMin + ValRange / 2
         ValTemp += RanGen.Next(-ValRange * 0.31, ValRange * 0.31)
         If ValTemp < PdMin Then ValTemp = PdMin
         If ValTemp > PdMax Then ValTemp = PdMax
@@ -311,7 +312,7 @@ Public Class frmNorsavikTimingTests
         End If
         CurrPd = ValTemp
         ValRange = RPMMax - RPMMin
-        ValTemp = ValRange / 2
+        ValTemp = RPMMin + ValRange / 2
         ValTemp += RanGen.Next(-ValRange * 0.31, ValRange * 0.31)
         If ValTemp < RPMMin Then ValTemp = RPMMin
         If ValTemp > RPMMax Then ValTemp = RPMMax
@@ -327,7 +328,7 @@ Public Class frmNorsavikTimingTests
         CurrRPM = ValTemp
         For cntr2 = 1 To 6
             ValRange = TsMax(cntr2) - TsMin(cntr2)
-            ValTemp = ValRange / 2
+            ValTemp = TsMin(cntr2) + ValRange / 2
             ValTemp += RanGen.Next(-ValRange * 0.31, ValRange * 0.31)
             If ValTemp < TsMin(cntr2) Then ValTemp = TsMin(cntr2)
             If ValTemp > TsMax(cntr2) Then ValTemp = TsMax(cntr2)
@@ -342,9 +343,8 @@ Public Class frmNorsavikTimingTests
             End If
             CurrTs(cntr2) = ValTemp
         Next
-        ' The upper bound is exclusive, so the value runs from LSMin - 1 to LSMax, which is 0 to
-        ' LSMax while LSMin is 1.
-        CurrLS = RanGen.Next(LSMin - 1, LSMax + 1)
+        ' The upper bound is exclusive, so the value runs from LSMin to LSMax.
+        CurrLS = RanGen.Next(LSMin, LSMax + 1)
 
     End Sub
 
@@ -384,26 +384,26 @@ Public Class frmNorsavikTimingTests
             RResp(4) = WVals(1)
             RResp(5) = WVals(0)
             WVals = ModbusFloatToRegisters(CurrRPM)
-            RResp(4) = WVals(1)
-            RResp(5) = WVals(0)
-            WVals = ModbusFloatToRegisters(CurrTs(1))
             RResp(6) = WVals(1)
             RResp(7) = WVals(0)
-            WVals = ModbusFloatToRegisters(CurrTs(2))
+            WVals = ModbusFloatToRegisters(CurrTs(1))
             RResp(8) = WVals(1)
             RResp(9) = WVals(0)
-            WVals = ModbusFloatToRegisters(CurrTs(3))
+            WVals = ModbusFloatToRegisters(CurrTs(2))
             RResp(10) = WVals(1)
             RResp(11) = WVals(0)
-            WVals = ModbusFloatToRegisters(CurrTs(4))
+            WVals = ModbusFloatToRegisters(CurrTs(3))
             RResp(12) = WVals(1)
             RResp(13) = WVals(0)
-            WVals = ModbusFloatToRegisters(CurrTs(5))
+            WVals = ModbusFloatToRegisters(CurrTs(4))
             RResp(14) = WVals(1)
             RResp(15) = WVals(0)
-            WVals = ModbusFloatToRegisters(CurrTs(6))
+            WVals = ModbusFloatToRegisters(CurrTs(5))
             RResp(16) = WVals(1)
             RResp(17) = WVals(0)
+            WVals = ModbusFloatToRegisters(CurrTs(6))
+            RResp(18) = WVals(1)
+            RResp(19) = WVals(0)
             ModbusWriteMultipleRegisters(1, wAddr, RCnt, RResp)
 
             'Write Pf(1:6), Tf(1:6),Vf(1:6) beginning at Register 40097
@@ -587,26 +587,26 @@ Public Class frmNorsavikTimingTests
             RResp(4) = WVals(1)
             RResp(5) = WVals(0)
             WVals = ModbusFloatToRegisters(CurrRPM)
-            RResp(4) = WVals(1)
-            RResp(5) = WVals(0)
-            WVals = ModbusFloatToRegisters(CurrTs(1))
             RResp(6) = WVals(1)
             RResp(7) = WVals(0)
-            WVals = ModbusFloatToRegisters(CurrTs(2))
+            WVals = ModbusFloatToRegisters(CurrTs(1))
             RResp(8) = WVals(1)
             RResp(9) = WVals(0)
-            WVals = ModbusFloatToRegisters(CurrTs(3))
+            WVals = ModbusFloatToRegisters(CurrTs(2))
             RResp(10) = WVals(1)
             RResp(11) = WVals(0)
-            WVals = ModbusFloatToRegisters(CurrTs(4))
+            WVals = ModbusFloatToRegisters(CurrTs(3))
             RResp(12) = WVals(1)
             RResp(13) = WVals(0)
-            WVals = ModbusFloatToRegisters(CurrTs(5))
+            WVals = ModbusFloatToRegisters(CurrTs(4))
             RResp(14) = WVals(1)
             RResp(15) = WVals(0)
-            WVals = ModbusFloatToRegisters(CurrTs(6))
+            WVals = ModbusFloatToRegisters(CurrTs(5))
             RResp(16) = WVals(1)
             RResp(17) = WVals(0)
+            WVals = ModbusFloatToRegisters(CurrTs(6))
+            RResp(18) = WVals(1)
+            RResp(19) = WVals(0)
             ModbusWriteMultipleRegisters(1, wAddr, RCnt, RResp)
 
             'Write Pf(1:6), Tf(1:6),Vf(1:6) beginning at Register 40097

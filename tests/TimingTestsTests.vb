@@ -3,14 +3,18 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Public Class TimingTestsTests
 
     ' Reads the stand-in from a Norsavik window, then opens the timing form with its button and
-    ' hands the form to test while it is shown.
-    Private Shared Sub WithTimingForm(test As Action(Of frmNorsavikTimingTests))
+    ' hands the form and the stand-in to test while the form is shown.
+    Private Shared Sub WithTimingForm(test As Action(Of frmNorsavikTimingTests, Device))
         Ui.Run(Sub()
                    Using Unit As New Device
                        Unit.PutFloat(2, 100, lowFirst:=True)    ' Ranges read from the window: Ps, Pd, RPM
                        Unit.PutFloat(3604 + 2, 200, lowFirst:=True)
+                       Unit.PutFloat(3604 + 4, 800, lowFirst:=True)
                        Unit.PutFloat(3604 + 6, 900, lowFirst:=True)
+                       Unit.PutFloat(3604 + 8, 1000, lowFirst:=True)
                        Unit.PutFloat(3604 + 10, 1200, lowFirst:=True)
+                       Unit.PutFloat(3604 + 20, 50, lowFirst:=True)   ' stage 1 suction temperature
+                       Unit.PutFloat(3604 + 22, 150, lowFirst:=True)
                        Unit.PutFloat(340, 2, lowFirst:=True)    ' cylinders, load steps, stages, throws
                        Unit.PutFloat(342, 3, lowFirst:=True)
                        Unit.PutFloat(344, 2, lowFirst:=True)
@@ -21,7 +25,7 @@ Public Class TimingTestsTests
                        Dim Shown As frmNorsavikTimingTests = Nothing
                        Using Watch = Ui.Answer(Sub(f)
                                                    Shown = f
-                                                   test(Shown)
+                                                   test(Shown, Unit)
                                                End Sub)
                            W.cmdTimingTests.PerformClick()
                        End Using
@@ -35,7 +39,7 @@ Public Class TimingTestsTests
 
     <Fact>
     Public Sub EachTestRunsItsPointsAndChartsTheTimes()
-        WithTimingForm(Sub(T)
+        WithTimingForm(Sub(T, Unit)
                            For Each Test In {T.optQuickTest, T.optRegularTest, T.optFullTest}
                                Test.Checked = True
                                T.cmdTest.PerformClick()
@@ -48,6 +52,10 @@ Public Class TimingTestsTests
                                    Assert.EndsWith(" ms", Result.Text)
                                Next
                                Assert.True(T.cmdTest.Enabled)
+                               ' The last point's Pd, RPM and stage 1 Ts, each within 31 % of the middle of its range
+                               Assert.InRange(Unit.GetFloat(4, lowFirst:=True), 819.0F, 881.0F)
+                               Assert.InRange(Unit.GetFloat(6, lowFirst:=True), 1038.0F, 1162.0F)
+                               Assert.InRange(Unit.GetFloat(8, lowFirst:=True), 69.0F, 131.0F)
                            Next
                        End Sub)
     End Sub
@@ -60,7 +68,7 @@ Public Class TimingTestsTests
 
     <Fact>
     Public Sub EscStopsTheTestAfterTheCurrentPoint()
-        WithTimingForm(Sub(T)
+        WithTimingForm(Sub(T, Unit)
                            Dim PressEsc As New Timer With {.Interval = 800}
                            AddHandler PressEsc.Tick, Sub()
                                                          PressEsc.Stop()
