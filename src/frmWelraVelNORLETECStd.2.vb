@@ -514,7 +514,7 @@ Partial Public Class frmWelraVelNORLETECStd
                         gridReadLS.Item(c, GridColIdx).Value = ModbusRegistersToFloat(RegisterVals(i - 1), RegisterVals(i))
                         GridColIdx += 1
                     Next
-                    RegAdd += RegCount / 2
+                    RegAdd += RegCount
                     GridColIdx = 0
                 Next
             Next
@@ -623,6 +623,7 @@ Partial Public Class frmWelraVelNORLETECStd
     Private Sub mnuSettings_Click(sender As Object, e As EventArgs) Handles mnuSettings.Click
         Dim oFrmSettings As New frmDataDiagnosticsSettings
         oFrmSettings.ShowDialog(Me)
+        oFrmSettings.Dispose()
         UpdateCommunicationSettings()
     End Sub
 
