@@ -63,7 +63,7 @@ Public Class frmDataDiagnosticsSettings
                 ' saved setting holds the address, not the name.
                 Dim ih As IPHostEntry = Dns.GetHostEntry(txtIPAddress.Text)
                 If ih.AddressList.Count > 0 Then
-                    ipadd = New IPAddress(ih.AddressList(0).Address)
+                    ipadd = ih.AddressList(0)
                     txtIPAddress.Text = ipadd.ToString
                 Else
                     MsgBox("Can't find IP address.")

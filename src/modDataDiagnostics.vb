@@ -250,13 +250,22 @@ Module modDataDiagnostics
         Return RegVals
     End Function
 
+    ''' <summary>
+    ''' A write the device does not take is reported as a failed connect is, with its reason.
+    ''' </summary>
     Public Sub ModbusWriteMultipleRegisters(ByVal UnitID As Byte, ByVal Address As UShort, ByVal Quantity As UShort, ByVal Registers() As Short)
 
         Select Case ComMode
             Case CommunicationModes.Modbus_Over_TCIP
-                eRCMExpressConnection.ModbusTCPIPControl.WriteMultipleRegisters(UnitID, Address, Quantity, Registers)
+                If eRCMExpressConnection.ModbusTCPIPControl.WriteMultipleRegisters(UnitID, Address, Quantity, Registers) <> Result.Ok Then
+                    Dim ErrorForm As New frmError
+                    ErrorForm.lblReadErr.Text = eRCMExpressConnection.ModbusTCPIPControl.GetLastErrorString()
+                    ErrorForm.ShowDialog()
+                End If
             Case CommunicationModes.Modbus_Over_Serial
-                eRCMExpressConnection.ModbusSerialControl.WriteMultipleRegisters(UnitID, Address, Quantity, Registers)
+                If eRCMExpressConnection.ModbusSerialControl.WriteMultipleRegisters(UnitID, Address, Quantity, Registers) <> WSMBS.Result.Ok Then
+                    MsgBox("Write Error: " + eRCMExpressConnection.ModbusSerialControl.GetLastErrorString())
+                End If
         End Select
 
     End Sub

@@ -67,6 +67,36 @@ Public Class ProductWindowTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub AWriteTheDeviceDropsShowsTheReason()
+        Ui.Run(Sub()
+                   ' Takes each connection and closes it at once, so connects succeed and requests fail.
+                   Dim Dropper As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+                   Dropper.Start()
+                   Dim Closer As New Threading.Thread(Sub()
+                                                          Try
+                                                              Do : Dropper.AcceptTcpClient().Close() : Loop
+                                                          Catch ex As Exception
+                                                          End Try
+                                                      End Sub) With {.IsBackground = True}
+                   Closer.Start()
+                   Try
+                       StartProgram({"0", "127.0.0.1", CType(Dropper.LocalEndpoint, Net.IPEndPoint).Port.ToString(), "1000", "0"})
+                       Dim Window As New frmNORLETECCustom
+                       Window.Show()
+                       Window.cmdRead.PerformClick()
+                       Dim Reasons As New List(Of String)
+                       Using Watch = Ui.Answer(Sub(f) Reasons.Add(CType(f, frmError).lblReadErr.Text))
+                           Window.cmdRefresh.PerformClick()
+                       End Using
+                       Assert.NotEmpty(Reasons)
+                       Assert.NotEqual("", Reasons(0))
+                   Finally
+                       Dropper.Stop()
+                   End Try
+               End Sub)
+    End Sub
+
     <Theory>
     <InlineData(GetType(frmNORLETECCustom))>
     <InlineData(GetType(frmNorsavik))>
