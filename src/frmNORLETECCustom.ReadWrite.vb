@@ -30,17 +30,17 @@ Partial Public Class frmNORLETECCustom
 
         ' Odd columns are toggled. The even columns from 2 hold the values that ReadModbus
         ' fills and ClearGrids clears, so they stay visible.
-        For i = 1 To gridReadLS.ColumnCount - 1 Step 2  ' skip the non-enginRead1 registers
+        For i = 1 To gridReadLS.ColumnCount - 1 Step 2  ' register columns only
             gridReadLS.Columns(i).Visible = Not (gridReadLS.Columns(i).Visible)
         Next
 
-        For i = 1 To gridReadStages.ColumnCount - 1 Step 2  ' skip the non-enginRead1 registers
+        For i = 1 To gridReadStages.ColumnCount - 1 Step 2  ' register columns only
             gridReadStages.Columns(i).Visible = Not (gridReadStages.Columns(i).Visible)
         Next
-        For i = 1 To gridReadThrows.ColumnCount - 1 Step 2  ' skip the non-enginRead1 registers
+        For i = 1 To gridReadThrows.ColumnCount - 1 Step 2  ' register columns only
             gridReadThrows.Columns(i).Visible = Not (gridReadThrows.Columns(i).Visible)
         Next
-        For i = 1 To gridHECERead.ColumnCount - 1 Step 2  ' skip the non-enginRead1 registers
+        For i = 1 To gridHECERead.ColumnCount - 1 Step 2  ' register columns only
             gridHECERead.Columns(i).Visible = Not (gridHECERead.Columns(i).Visible)
         Next
 
@@ -87,7 +87,7 @@ Partial Public Class frmNORLETECCustom
                     .Item(col, row).Value = ""
                 Next
             Next
-        End With ' end modbus enginRead1 grid
+        End With ' end modbus eng read 1 grid
 
         With gridRead2
             For col = 2 To .ColumnCount - 1  ' skip the register row
@@ -230,7 +230,7 @@ Partial Public Class frmNORLETECCustom
                 index += 1
             Next
 
-            'enginRead1
+            'eng read 1
             scols = 50
             fromAddress = 274
             ModbusReadHoldingRegisters(1, fromAddress, scols, RegisterVals)
@@ -504,24 +504,24 @@ Partial Public Class frmNORLETECCustom
     End Sub
 
     Private Sub cmdRefresh_Click(sender As Object, e As EventArgs) Handles cmdRefresh.Click
-        Dim stp As Stopwatch = New Stopwatch()
-        stp.Start()
+        Dim sw As Stopwatch = New Stopwatch()
+        sw.Start()
         Cursor = Cursors.WaitCursor
         WriteModbus()
-        stp.Stop()
+        sw.Stop()
         ' The three labels time write, wait and read separately. Each Restart zeroes the count
         ' before the next step.
-        lblwritetime.Text = stp.ElapsedMilliseconds & " m/s"
-        stp.Restart()
+        lblwritetime.Text = sw.ElapsedMilliseconds & " m/s"
+        sw.Restart()
         ' The read-back waits until the device reports idle, so the grids show what was saved
         ' rather than what was sent.
         WaitIsBusy()
-        stp.Stop()
-        lblExpresstime.Text = stp.ElapsedMilliseconds & " m/s"
-        stp.Restart()
+        sw.Stop()
+        lblExpresstime.Text = sw.ElapsedMilliseconds & " m/s"
+        sw.Restart()
         ReadModbus()
-        stp.Stop()
-        lblreadtime.Text = stp.ElapsedMilliseconds & " m/s"
+        sw.Stop()
+        lblreadtime.Text = sw.ElapsedMilliseconds & " m/s"
         Cursor = Cursors.Default
     End Sub
 
@@ -530,20 +530,20 @@ Partial Public Class frmNORLETECCustom
     ''' when that value reads 0, rechecking every 10 ms.
     ''' </summary>
     Private Sub WaitIsBusy()
-        Dim fromAddress, scols, index, number As Integer
+        Dim fromAddress, scols, IsBusy, number As Integer
         Dim regs(2) As Short
         ' WriteModbus closes its connection before returning, so this opens its own
         ' connection.
         ModbusConnect()
         scols = 2
         fromAddress = 274
-        index = CInt(1)
+        IsBusy = CInt(1)
         number = 0
         System.Threading.Thread.Sleep(50)
-        While index <> 0
+        While IsBusy <> 0
             ModbusReadHoldingRegisters(1, fromAddress, scols, regs)
             For i = 1 To scols Step 2
-                index = CInt(ModbusRegistersToFloat(regs(i - 1), regs(i)))
+                IsBusy = CInt(ModbusRegistersToFloat(regs(i - 1), regs(i)))
 
             Next
             number += 1
@@ -644,11 +644,11 @@ Partial Public Class frmNORLETECCustom
     Private Sub mnuSoftwareLic_Click(sender As Object, e As EventArgs) Handles mnuSoftwareLic.Click
         ' The licence form is reused as a read-only notice. Hiding the text box and reject
         ' button and relabelling accept leaves only a way to close it.
-        Dim template As New frmLegal
-        template.TextBox1.Visible = False
-        template.cmdAccept.Text = "Ok"
-        template.cmdReject.Visible = False
-        template.ShowDialog(Me)
+        Dim legalForm As New frmLegal
+        legalForm.TextBox1.Visible = False
+        legalForm.cmdAccept.Text = "Ok"
+        legalForm.cmdReject.Visible = False
+        legalForm.ShowDialog(Me)
     End Sub
 
 End Class

@@ -474,8 +474,8 @@ Public Class frmNORLETECCustomClientConfigurator
     Private Sub Text_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtIPAddress.KeyPress, txtSubnetMask.KeyPress, txtGateway.KeyPress
 
         Dim thisText As TextBox = CType(sender, TextBox)
-        Dim ktp As Char = e.KeyChar
-        Select Case ktp
+        Dim KeyChar As Char = e.KeyChar
+        Select Case KeyChar
             Case "."
                 Dim count As Integer = 0
                 Dim i As Integer
@@ -489,7 +489,7 @@ Public Class frmNORLETECCustomClientConfigurator
                 End If
             Case Chr(Keys.Enter) : SelectNextControl(ActiveControl, True, True, True, True) : Exit Sub
             Case Chr(Keys.Back)
-            Case Else : If Not ktp Like "[0-9]" Then e.Handled = True
+            Case Else : If Not KeyChar Like "[0-9]" Then e.Handled = True
         End Select
     End Sub
     Private Sub txt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtViewerFile9.KeyPress, txtViewerFile8.KeyPress, txtViewerFile7.KeyPress, txtViewerFile6.KeyPress, txtViewerFile5.KeyPress, txtViewerFile4.KeyPress, txtViewerFile3.KeyPress, txtViewerFile2.KeyPress, txtViewerFile1.KeyPress, txtFirmware.KeyPress
@@ -498,16 +498,16 @@ Public Class frmNORLETECCustomClientConfigurator
     Private Sub optActiveViewerFile_CheckedChanged(sender As Object, e As EventArgs) Handles optActiveViewerFile1Serv1.CheckedChanged, optActiveViewerFile2Serv1.CheckedChanged, optActiveViewerFile3Serv1.CheckedChanged, optActiveViewerFile4Serv1.CheckedChanged, optActiveViewerFile5Serv1.CheckedChanged, optActiveViewerFile6Serv1.CheckedChanged, optActiveViewerFile7Serv1.CheckedChanged, optActiveViewerFile8Serv1.CheckedChanged, optActiveViewerFile9Serv1.CheckedChanged
         Dim ThisRadBut As RadioButton = sender
         If ThisRadBut.Checked = True Then
-            Dim CurCtrlNamber As Integer = ThisRadBut.Name.Substring(ThisRadBut.Name.Length - 1 - 5, 1)
-            If IO.File.Exists(CType(GetControlByName(GroupBox6, "txtViewerFile" & CurCtrlNamber), TextBox).Text) = False Then ThisRadBut.Checked = False : Exit Sub
+            Dim CurCtrlNumber As Integer = ThisRadBut.Name.Substring(ThisRadBut.Name.Length - 1 - 5, 1)
+            If IO.File.Exists(CType(GetControlByName(GroupBox6, "txtViewerFile" & CurCtrlNumber), TextBox).Text) = False Then ThisRadBut.Checked = False : Exit Sub
         End If
     End Sub
     Private Sub txt_TextChanged(sender As Object, e As EventArgs) Handles txtViewerFile1.TextChanged, txtViewerFile2.TextChanged, txtViewerFile3.TextChanged, txtViewerFile4.TextChanged, txtViewerFile5.TextChanged, txtViewerFile6.TextChanged, txtViewerFile7.TextChanged, txtViewerFile8.TextChanged, txtViewerFile9.TextChanged, txtFirmware.TextChanged, txtIPAddress.TextChanged, txtGateway.TextChanged, txtSubnetMask.TextChanged
         Dim ThisTxt As TextBox = sender
         Resp = "" : lblStatus.Text = ""
         If IO.File.Exists(ThisTxt.Text) = False AndAlso ThisTxt.Name.StartsWith("txtViewerFile") Then
-            Dim CurCtrlNamber As Integer = ThisTxt.Name.Substring(ThisTxt.Name.Length - 1, 1)
-            Dim CurRad As RadioButton = GetControlByName(pnlActiveFileServ1, "optActiveViewerFile" & CurCtrlNamber & "Serv1")
+            Dim CurCtrlNumber As Integer = ThisTxt.Name.Substring(ThisTxt.Name.Length - 1, 1)
+            Dim CurRad As RadioButton = GetControlByName(pnlActiveFileServ1, "optActiveViewerFile" & CurCtrlNumber & "Serv1")
             If CurRad.Checked = True Then CurRad.Checked = False : Exit Sub
         End If
     End Sub

@@ -644,61 +644,61 @@ Partial Public Class frmNorsavik
     ''' </summary>
     Private Sub ClearGrids()
 
-        Dim i, iMod As Integer
+        Dim i, row As Integer
 
         ' Stops at ColumnCount - 2, so the last column, which holds row indexes, stays as set up.
         For i = 2 To Me.gridWrite.ColumnCount - 2 Step 1
-            For iMod = 0 To Me.gridWrite.RowCount - 1 Step 1
-                Me.gridWrite.Item(i, iMod).Value = ""
+            For row = 0 To Me.gridWrite.RowCount - 1 Step 1
+                Me.gridWrite.Item(i, row).Value = ""
             Next
         Next
         ' Single-value grids clear from column 2 to the last column.
         For i = 2 To Me.gridRead1.ColumnCount - 1 Step 1
-            For iMod = 0 To Me.gridRead1.RowCount - 1 Step 1
-                Me.gridRead1.Item(i, iMod).Value = ""
+            For row = 0 To Me.gridRead1.RowCount - 1 Step 1
+                Me.gridRead1.Item(i, row).Value = ""
             Next
         Next
 
         For i = 2 To Me.gridRead2.ColumnCount - 1 Step 1
-            For iMod = 0 To Me.gridRead2.RowCount - 1 Step 1
-                Me.gridRead2.Item(i, iMod).Value = ""
+            For row = 0 To Me.gridRead2.RowCount - 1 Step 1
+                Me.gridRead2.Item(i, row).Value = ""
             Next
         Next
 
         For i = 2 To Me.gridCondMon.ColumnCount - 1 Step 1
-            For iMod = 0 To Me.gridCondMon.RowCount - 1 Step 1
-                Me.gridCondMon.Item(i, iMod).Value = ""
+            For row = 0 To Me.gridCondMon.RowCount - 1 Step 1
+                Me.gridCondMon.Item(i, row).Value = ""
             Next
         Next
 
         ' Starting at column 2 with step 2 clears the even value columns only.
         For i = 2 To Me.gridReadLS.ColumnCount - 1 Step 2
-            For iMod = 0 To Me.gridReadLS.RowCount - 1 Step 1
-                Me.gridReadLS.Item(i, iMod).Value = ""
+            For row = 0 To Me.gridReadLS.RowCount - 1 Step 1
+                Me.gridReadLS.Item(i, row).Value = ""
             Next
         Next
 
         For i = 2 To Me.gridReadStages.ColumnCount - 1 Step 2
-            For iMod = 0 To Me.gridReadStages.RowCount - 1 Step 1
-                Me.gridReadStages.Item(i, iMod).Value = ""
+            For row = 0 To Me.gridReadStages.RowCount - 1 Step 1
+                Me.gridReadStages.Item(i, row).Value = ""
             Next
         Next
 
         For i = 2 To Me.gridReadThrows.ColumnCount - 1 Step 2
-            For iMod = 0 To Me.gridReadThrows.RowCount - 1 Step 1
-                Me.gridReadThrows.Item(i, iMod).Value = ""
+            For row = 0 To Me.gridReadThrows.RowCount - 1 Step 1
+                Me.gridReadThrows.Item(i, row).Value = ""
             Next
         Next
 
         For i = 2 To Me.gridHECERead.ColumnCount - 1 Step 2
-            For iMod = 0 To Me.gridHECERead.RowCount - 1 Step 1
-                Me.gridHECERead.Item(i, iMod).Value = ""
+            For row = 0 To Me.gridHECERead.RowCount - 1 Step 1
+                Me.gridHECERead.Item(i, row).Value = ""
             Next
         Next
 
         For i = 2 To Me.gridReadRanges.ColumnCount - 1 Step 1
-            For iMod = 0 To Me.gridReadRanges.RowCount - 1 Step 1
-                Me.gridReadRanges.Item(i, iMod).Value = ""
+            For row = 0 To Me.gridReadRanges.RowCount - 1 Step 1
+                Me.gridReadRanges.Item(i, row).Value = ""
             Next
         Next
 

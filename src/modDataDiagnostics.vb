@@ -136,35 +136,35 @@ Module modDataDiagnostics
 
     ' Modbus TCIP and Modbus Serial wrappers
     Public Function ModbusConnect() As Boolean
-        Dim NomResult As Result
-        Dim NsmResult As WSMBS.Result
+        Dim TCPResult As Result
+        Dim SerialResult As WSMBS.Result
 
         ' Both controls must already be assigned in eRCMExpressConnection. For serial,
         ' UpdateCommunicationSettings must run first, because Open uses the properties it sets.
         If ComMode = CommunicationModes.Modbus_Over_TCIP Then
             ' Use the user's address unless X is entered, else use the product's fixed address
             If eRCMExpressConnection.ModbusTCPIPSettings.SlaveIPAddy <> "X" Then
-                NomResult = eRCMExpressConnection.ModbusTCPIPControl.Connect(eRCMExpressConnection.ModbusTCPIPSettings.SlaveIPAddy, eRCMExpressConnection.ModbusTCPIPSettings.SlaveIPPort)
+                TCPResult = eRCMExpressConnection.ModbusTCPIPControl.Connect(eRCMExpressConnection.ModbusTCPIPSettings.SlaveIPAddy, eRCMExpressConnection.ModbusTCPIPSettings.SlaveIPPort)
             Else
                 ' Each product uses a fixed IP address
                 Select Case SelectedProduct
                     Case 0 ' eRCM Express
-                        NomResult = eRCMExpressConnection.ModbusTCPIPControl.Connect("192.168.1.201", eRCMExpressConnection.ModbusTCPIPSettings.SlaveIPPort)
+                        TCPResult = eRCMExpressConnection.ModbusTCPIPControl.Connect("192.168.1.201", eRCMExpressConnection.ModbusTCPIPSettings.SlaveIPPort)
                     Case 1 ' HDA Quasar
-                        NomResult = eRCMExpressConnection.ModbusTCPIPControl.Connect("192.168.10.220", eRCMExpressConnection.ModbusTCPIPSettings.SlaveIPPort)
+                        TCPResult = eRCMExpressConnection.ModbusTCPIPControl.Connect("192.168.10.220", eRCMExpressConnection.ModbusTCPIPSettings.SlaveIPPort)
                     Case 2 ' eRCM Wide
-                        NomResult = eRCMExpressConnection.ModbusTCPIPControl.Connect("192.168.1.201", eRCMExpressConnection.ModbusTCPIPSettings.SlaveIPPort)
+                        TCPResult = eRCMExpressConnection.ModbusTCPIPControl.Connect("192.168.1.201", eRCMExpressConnection.ModbusTCPIPSettings.SlaveIPPort)
                 End Select
             End If
-            If NomResult <> Result.Ok Then
+            If TCPResult <> Result.Ok Then
                 Dim ErrorForm As New frmError
                 ErrorForm.lblReadErr.Text = eRCMExpressConnection.ModbusTCPIPControl.GetLastErrorString()
                 ErrorForm.ShowDialog()
                 Return False
             End If
         ElseIf ComMode = CommunicationModes.Modbus_Over_Serial Then
-            NsmResult = eRCMExpressConnection.ModbusSerialControl.Open()
-            If NsmResult <> WSMBS.Result.Ok Then
+            SerialResult = eRCMExpressConnection.ModbusSerialControl.Open()
+            If SerialResult <> WSMBS.Result.Ok Then
                 MsgBox("Read Error: " + modDataDiagnostics.eRCMExpressConnection.ModbusSerialControl.GetLastErrorString())
                 Return False
             End If
