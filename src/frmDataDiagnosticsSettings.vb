@@ -56,8 +56,7 @@ Public Class frmDataDiagnosticsSettings
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
 
         Dim ipadd As IPAddress
-        Dim _res As Boolean = IPAddress.TryParse(txtIPAddress.Text, ipadd)
-        If _res = False Then
+        If Not IPAddress.TryParse(txtIPAddress.Text, ipadd) Then
             Try
                 ' A host name is resolved once here and replaced by its first address, so the
                 ' saved setting holds the address, not the name.

@@ -158,8 +158,6 @@ Partial Public Class frmNORLETECCustom
     End Sub
 
     Private Sub ReadModbus()
-        Dim regs(500) As Short
-
         If ModbusConnect() Then
 
             ' Drawing is paused while hundreds of cells change and is resumed for the same
@@ -310,7 +308,7 @@ Partial Public Class frmNORLETECCustom
             Next
 
             'read the line size monitoring blocks
-            scols = CInt(NumLS * 2)
+            scols = NumLS * 2
             rowIndex = 0
             For index = 2 To 6 Step 2          ' do engines 1-3        
                 If index = 2 Then
@@ -344,7 +342,7 @@ Partial Public Class frmNORLETECCustom
             If Serv2NumLS > 0 And InDualServiceMode Then
 
 
-                scols = CInt(Serv2NumLS * 2)
+                scols = Serv2NumLS * 2
                 ' Second-service line-size values go in rows from 50 down, below the first
                 ' service's rows. Their register blocks start 100 above the first service's
                 ' (544 against 444).
@@ -530,15 +528,14 @@ Partial Public Class frmNORLETECCustom
     ''' when that value reads 0, rechecking every 10 ms.
     ''' </summary>
     Private Sub WaitIsBusy()
-        Dim fromAddress, scols, IsBusy, number As Integer
+        Dim fromAddress, scols, IsBusy As Integer
         Dim regs(2) As Short
         ' WriteModbus closes its connection before returning, so this opens its own
         ' connection.
         ModbusConnect()
         scols = 2
         fromAddress = 274
-        IsBusy = CInt(1)
-        number = 0
+        IsBusy = 1
         System.Threading.Thread.Sleep(50)
         While IsBusy <> 0
             ModbusReadHoldingRegisters(1, fromAddress, scols, regs)
@@ -546,7 +543,6 @@ Partial Public Class frmNORLETECCustom
                 IsBusy = CInt(ModbusRegistersToFloat(regs(i - 1), regs(i)))
 
             Next
-            number += 1
             Threading.Thread.Sleep(10)
         End While
 
@@ -554,7 +550,7 @@ Partial Public Class frmNORLETECCustom
     End Sub
 
     Private Sub WriteModbus()
-        Dim rowIndex, startAddress, Regs, scols, i As Integer
+        Dim rowIndex, startAddress, scols, i As Integer
         Dim IntArray(1) As Int16
 
         If ModbusConnect() Then

@@ -33,7 +33,6 @@ Public Class frmNORLETECCustomClientConfigurator
         SkipSendingMsgWarning = True : cmdSend.PerformClick() : SkipSendingMsgWarning = False
         If InitSendDataFailed Then Exit Sub
         Timer2.Enabled = True
-        Dim NewThread As New System.Threading.Thread(AddressOf listenerThread)
         Dim TheThread As New Thread(AddressOf Me.listenerThread)
         TheThread.Start()
         DoneLoading = True
@@ -95,7 +94,7 @@ Public Class frmNORLETECCustomClientConfigurator
         End If
     End Function
     Public Sub listenerThread()
-        Dim server As TcpListener, client As TcpClient = Nothing
+        Dim server As TcpListener = Nothing, client As TcpClient = Nothing
         Try
             server = New TcpListener(IPAddress.Any, 80)
             Dim stream As NetworkStream
@@ -175,12 +174,12 @@ Public Class frmNORLETECCustomClientConfigurator
                 CurrTxtBox = GetControlByName(GroupBox6, "txtViewerFile" & i)
                 If File.Exists(CurrTxtBox.Text) And Path.GetExtension(CurrTxtBox.Text).ToLower = ".rvf" Then
                     Stream = File.OpenRead(CurrTxtBox.Text)
-                    Header = System.BitConverter.GetBytes(System.Convert.ToInt64(Stream.Length))
+                    Header = System.BitConverter.GetBytes(Stream.Length)
                     ReDim Preserve SendData(SendData.Length + Header.Length - 1)
                     Header.CopyTo(SendData, Count)
                     Count = SendData.Length
                     Header = System.Text.Encoding.Unicode.GetBytes(Path.GetFileName(CurrTxtBox.Text))
-                    Header = System.BitConverter.GetBytes(System.Convert.ToInt32(Header.Length))
+                    Header = System.BitConverter.GetBytes(Header.Length)
                     ReDim Preserve SendData(SendData.Length + Header.Length - 1)
                     Header.CopyTo(SendData, Count)
                     Count = SendData.Length
@@ -254,12 +253,12 @@ Public Class frmNORLETECCustomClientConfigurator
                 If VerifiedSelfExtrator(EncryptedKey, txtFirmware.Text) Then
                     'Send firmware file
                     Stream = File.OpenRead(txtFirmware.Text)
-                    Header = System.BitConverter.GetBytes(System.Convert.ToInt64(Stream.Length))
+                    Header = System.BitConverter.GetBytes(Stream.Length)
                     ReDim Preserve SendData(SendData.Length + Header.Length - 1)
                     Header.CopyTo(SendData, Count)
                     Count = SendData.Length
                     Header = System.Text.Encoding.Unicode.GetBytes(Path.GetFileName(txtFirmware.Text))
-                    Header = System.BitConverter.GetBytes(System.Convert.ToInt32(Header.Length))
+                    Header = System.BitConverter.GetBytes(Header.Length)
                     ReDim Preserve SendData(SendData.Length + Header.Length - 1)
                     Header.CopyTo(SendData, Count)
                     Count = SendData.Length
@@ -481,7 +480,7 @@ Public Class frmNORLETECCustomClientConfigurator
                 Dim i As Integer
                 For i = 0 To thisText.Text.Length - 1
                     If (thisText.Text(i) = ".") Then
-                        count += +1
+                        count += 1
                     End If
                 Next
                 If count >= 3 Then

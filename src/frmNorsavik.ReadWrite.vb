@@ -12,7 +12,6 @@ Partial Public Class frmNorsavik
     ''' Addresses are written 40001-based.
     ''' </summary>
     Private Sub ReadModbus_Everything()
-        Dim TotalReadRegister(500) As Int16
         Dim i As Integer
         Dim k As Integer = 0
         Dim j As Integer
@@ -257,7 +256,6 @@ Partial Public Class frmNorsavik
     ''' counts read from gridRead2 bound the later loops.
     ''' </summary>
     Private Sub ReadModbus()
-        Dim TotalReadRegister(500) As Int16
         Dim i As Integer
         Dim k As Integer
         Dim j As Integer
@@ -428,9 +426,7 @@ Partial Public Class frmNorsavik
                         For i = 1 To j Step 2
                             ' The column 2 block holds Int32 values; columns 4 and 6 hold floats.
                             If col = 2 Then
-                                Dim temp As Int32
-                                temp = CDbl(ModbusRegistersToInt32(RegisterVals(i), RegisterVals(i - 1)))
-                                gridReadLS.Item(m, k).Value = temp
+                                gridReadLS.Item(m, k).Value = CInt(ModbusRegistersToInt32(RegisterVals(i), RegisterVals(i - 1)))
                             Else
                                 gridReadLS.Item(m, k).Value = ModbusRegistersToFloat(RegisterVals(i), RegisterVals(i - 1))
                             End If
@@ -634,7 +630,6 @@ Partial Public Class frmNorsavik
         Dim StartReg As Integer
         Dim j As Integer
         Dim RegisterTemp(2) As Int16
-        Dim loopcount As Integer
         modDataDiagnostics.ModbusConnect()
 
         ' Two registers at offset 274 (40275) hold one float, the same value shown in the first
@@ -642,15 +637,13 @@ Partial Public Class frmNorsavik
         k = 2
         StartReg = 274
         j = 1
-        loopcount = 0
         ' j is an Integer, so the float is rounded to even on assignment, and any value from -0.5
-        ' to 0.5 ends the wait. The loop has no limit on loopcount; it returns only once the value
+        ' to 0.5 ends the wait. The loop has no limit; it returns only once the value
         ' reads as zero.
         Do While j <> 0
             System.Threading.Thread.Sleep(20)
             ModbusReadHoldingRegisters(1, StartReg, k, RegisterTemp)
             j = ModbusRegistersToFloat(RegisterTemp(1), RegisterTemp(0))
-            loopcount = loopcount + 1
         Loop
         modDataDiagnostics.ModbusDisconnect()
         ' This pause comes after the disconnect, before ReadModbus opens its own connection.

@@ -79,19 +79,17 @@ Public Class frmNorsavikTimingTests
     ''' calculation time includes that 20 ms.
     ''' </summary>
     Private Sub WaitIsBusy()
-        Dim RRegAddr As Integer, RCnt As Integer, RVals(2) As Short, Temp As Integer, OkCntr As Integer
+        Dim RRegAddr As Integer, RCnt As Integer, RVals(2) As Short, Temp As Integer
 
         RCnt = 2
         RRegAddr = 274  ' Read Input = Register 40275
         Temp = 1
-        OkCntr = 0
         Do While Temp
             Threading.Thread.Sleep(20)
             ModbusReadHoldingRegisters(1, RRegAddr, RCnt, RVals)
             ' Assigning the float to an Integer rounds it, so any reading from -0.5 to 0.5 ends
             ' the wait. Element 1 comes first to mirror how the writes store each converted pair.
             Temp = ModbusRegistersToFloat(RVals(1), RVals(0))
-            OkCntr += 1
         Loop
     End Sub
 
@@ -115,8 +113,8 @@ Public Class frmNorsavikTimingTests
         ProgressBar1.Value = 0
         ProgressBar1.Visible = True
         Array.Clear(WriteTime, 0, WriteTime.Length)
-        Array.Clear(CalcTime, 0, WriteTime.Length)
-        Array.Clear(ReadTime, 0, WriteTime.Length)
+        Array.Clear(CalcTime, 0, CalcTime.Length)
+        Array.Clear(ReadTime, 0, ReadTime.Length)
         ' These are disabled because the DoEvents calls in the test loops would otherwise let a
         ' second click start a run inside this one.
         cmdTest.Enabled = False
@@ -680,10 +678,9 @@ Public Class frmNorsavikTimingTests
             If WriteTime(cntr) > maxValueTemp Then maxValueTemp = WriteTime(cntr)
             avgValueTemp += WriteTime(cntr)
         Next cntr
-        ' The divisor is the literal 100, which matches NUM_TEST_POINTS. After Esc, the points
-        ' that were not run keep the 0 set in cmdTest_Click, so they chart as 0 ms, make the
-        ' minimum 0 and pull the average down.
-        avgValueTemp /= 100
+        ' After Esc, the points that were not run keep the 0 set in cmdTest_Click, so they chart
+        ' as 0 ms, make the minimum 0 and pull the average down.
+        avgValueTemp /= NUM_TEST_POINTS
         ' The format rounds to whole milliseconds.
         lblWriteMax.Text = Format(maxValueTemp, "########0") & " ms"
         lblWriteMin.Text = Format(minValueTemp, "########0") & " ms"
@@ -698,7 +695,7 @@ Public Class frmNorsavikTimingTests
             If CalcTime(cntr) > maxValueTemp Then maxValueTemp = CalcTime(cntr)
             avgValueTemp += CalcTime(cntr)
         Next
-        avgValueTemp /= 100
+        avgValueTemp /= NUM_TEST_POINTS
         lblCalcMax.Text = Format(maxValueTemp, "########0") & " ms"
         lblCalcMin.Text = Format(minValueTemp, "########0") & " ms"
         lblCalcAvg.Text = Format(avgValueTemp, "########0") & " ms"
@@ -712,7 +709,7 @@ Public Class frmNorsavikTimingTests
             If ReadTime(cntr) > maxValueTemp Then maxValueTemp = ReadTime(cntr)
             avgValueTemp += ReadTime(cntr)
         Next
-        avgValueTemp /= 100
+        avgValueTemp /= NUM_TEST_POINTS
         lblReadMax.Text = Format(maxValueTemp, "########0") & " ms"
         lblReadMin.Text = Format(minValueTemp, "########0") & " ms"
         lblReadAvg.Text = Format(avgValueTemp, "########0") & " ms"

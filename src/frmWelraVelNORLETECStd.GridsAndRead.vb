@@ -426,7 +426,6 @@ Partial Public Class frmWelraVelNORLETECStd
     ''' </summary>
     Private Sub ReadModbus()
         Dim RegAdd, RegCount, Idx, GridColIdx As Integer
-        Dim IRegisterVals(500) As Int16
 
         ' When the connection fails, nothing is cleared, and the grids keep the last values shown.
         If ModbusConnect() = True Then
@@ -660,22 +659,20 @@ Partial Public Class frmWelraVelNORLETECStd
     ''' Polls offset 26 every 10 ms until the busy value converts to 0.
     ''' </summary>
     Private Sub WaitIsBusy()
-        Dim RegAdd, RegCount, IsBusy, i, Retry As Integer
+        Dim RegAdd, RegCount, IsBusy As Integer
         Dim RegVals(2) As Int16
 
         ModbusConnect()
         RegCount = 2
         RegAdd = 26
         IsBusy = 1
-        Retry = 0
         ' The loop ends only when the float, assigned to an Integer, rounds to 0.
         While IsBusy <> 0
             Threading.Thread.Sleep(10)
             ModbusReadHoldingRegisters(1, RegAdd, RegCount, RegVals)
             For Idx = 1 To RegCount Step 2
-                IsBusy = CDbl(ModbusRegistersToFloat(RegVals(Idx - 1), RegVals(Idx)))
+                IsBusy = CInt(ModbusRegistersToFloat(RegVals(Idx - 1), RegVals(Idx)))
             Next
-            Retry += 1
         End While
 
         ModbusDisconnect()
